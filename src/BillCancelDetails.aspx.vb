@@ -185,10 +185,7 @@ Partial Class Insurance_BillCancelDetails
     End Sub
 
     Private Sub RunScript(ByVal [Script] As String, Optional ByVal addScriptTag As Boolean = False)
-        If addScriptTag Then
-            [Script] = "$(document).ready(function() {   " & [Script] + "});" & "$('#rmbType').trigger('change');"
-        End If
-        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), [Script], True)
+        _GenFun.RunScript(Me, [Script], addScriptTag)
     End Sub
 
     'Save Button
