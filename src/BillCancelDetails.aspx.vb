@@ -185,7 +185,10 @@ Partial Class Insurance_BillCancelDetails
     End Sub
 
     Private Sub RunScript(ByVal [Script] As String, Optional ByVal addScriptTag As Boolean = False)
-        _GenFun.RunScript(Me, [Script], addScriptTag)
+        If addScriptTag Then
+            [Script] = "$(document).ready(function() {   " & [Script] + "});" & "$('#rmbType').trigger('change');"
+        End If
+        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), [Script], True)
     End Sub
 
     'Save Button
