@@ -326,6 +326,7 @@ Partial Class Insurance_BillCancelDetails
             End If
         Catch _err As Exception
             objGenFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & _err.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, _err, "", "")
+            RunScript("ShowError('Warning','Cannot save, an error occurred. Please try again.')")
         End Try
     End Sub
 

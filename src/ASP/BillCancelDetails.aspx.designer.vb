@@ -1225,9 +1225,8 @@ Namespace ASP
             ctrl.ID = "txtFinRemarks"
             ctrl.TextMode = TextBoxMode.MultiLine
             ctrl.Width = New Unit(685.0R, UnitType.Pixel)
-            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return CheckLength();")
+            CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return CheckLength() && ValidAlphabet(event);")
             ctrl.CssClass = "Mandatory"
-            CType(ctrl, IAttributeAccessor).SetAttribute("onkeyup", "return ValidAlphabet(event);")
             Return ctrl
         End Function
 
@@ -1395,7 +1394,7 @@ Namespace ASP
             Dim ctrl As New HtmlForm()
             Me.DailyVisitEntry = ctrl
             ctrl.ID = "DailyVisitEntry"
-            ctrl.Method = "get"
+            ctrl.Method = "post"
             Dim scriptManager As ScriptManager
             Dim updateProgress As UpdateProgress
             Dim updatePanel As UpdatePanel
