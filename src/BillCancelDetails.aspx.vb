@@ -135,14 +135,14 @@ Partial Class Insurance_BillCancelDetails
             For i As Integer = 0 To dtTemp.Rows.Count - 1
                 amt = Val(dtTemp.Rows(i)("Rcn_Amount").ToString)
                 ext = Val(dtTemp.Rows(i)("Rcn_Extamt").ToString)
-                pen = Val(dtTemp.Rows(i)("RCN_DISPUT").ToString)
+                wri = Val(dtTemp.Rows(i)("RCN_DISPUT").ToString)
                 dis1 = Val(dtTemp.Rows(i)("RDN_DISCOUNT").ToString)
-                wri = Val(dtTemp.Rows(i)("RCN_PENDAMT").ToString)
+                pen = Val(dtTemp.Rows(i)("RCN_PENDAMT").ToString)
                 total = total + amt
                 extraamt = extraamt + ext
-                writeoff = writeoff + pen
+                writeoff = writeoff + wri
                 dis = dis + dis1
-                pending = pending + wri
+                pending = pending + pen
             Next
             lblPaidamt.Text = Format(total, hdndecimal.Value)
             lblExtraamt.Text = Format(extraamt, hdndecimal.Value)
