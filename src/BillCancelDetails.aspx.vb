@@ -202,7 +202,7 @@ Partial Class Insurance_BillCancelDetails
                 rcno = Request("Rc_No")
             End If
             Dim usercode = CType(Session("UserCode"), String)
-            Dim InvNo As String
+            Dim cancelled As Boolean
             Dim svrcno = rcno.Trim.PadLeft(6, "0")
             Dim Fremark = txtFinRemarks.Text
             Dim Remark = txtRemark.Text
@@ -249,7 +249,7 @@ Partial Class Insurance_BillCancelDetails
 
             If flg = True Then
                 Dim dtBal As New DataTable
-                Dim dtfinish As String
+                Dim finished As Boolean
                 Dim _piBal As Double
                 Dim finishDt As Date
 
@@ -273,16 +273,16 @@ Partial Class Insurance_BillCancelDetails
                                 Exit Sub
                             End If
 
-                            dtfinish = New InsuranceBLL().InsertFinishBillData(usercode, Fremark, svrcno)
+                            finished = New InsuranceBLL().InsertFinishBillData(usercode, Fremark, svrcno)
 
-                            If dtfinish Then
+                            If finished Then
                                 RunScript("ShowError('Success','Bill successfully finished.')")
                                 _GenFun.RunScript(Me, "setTimeout( function(){ParentDialogClose();},800 );", False)
                             End If
                         End If
                     Else
-                        dtfinish = New InsuranceBLL().InsertFinishBillData(usercode, Fremark, svrcno)
-                        If dtfinish Then
+                        finished = New InsuranceBLL().InsertFinishBillData(usercode, Fremark, svrcno)
+                        If finished Then
                             RunScript("ShowError('Success','Bill successfully finished.')")
                             _GenFun.RunScript(Me, "setTimeout( function(){ParentDialogClose();},800 );", False)
                         End If
@@ -313,8 +313,8 @@ Partial Class Insurance_BillCancelDetails
                             Exit Sub
                         End If
 
-                        InvNo = New InsuranceBLL().UpdateBillCancelDetails(rccslno, bmcslno, CStr(rcnsl), CStr(rcnamt), CStr(rcnpamt), CStr(rcnextamt), modules, Remark)
-                        If Not CBool(InvNo) Then
+                        cancelled = New InsuranceBLL().UpdateBillCancelDetails(rccslno, bmcslno, CStr(rcnsl), CStr(rcnamt), CStr(rcnpamt), CStr(rcnextamt), modules, Remark)
+                        If Not cancelled Then
                             RunScript("ShowError('Warning','Another user opened the same receipt, cannot edit..')")
                         Else
                             RunScript("ShowError('Success','Data Cancelled Successfully..')")
